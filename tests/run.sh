@@ -1,0 +1,10 @@
+#!/usr/bin/env bash
+# Builds the host workaround, the program and its tests, then runs the tests under mono.
+# Needs a display: xvfb-run -a bash tests/run.sh
+set -euo pipefail
+cd "$(dirname "$0")/.."
+root=$(pwd)
+gcc -shared -fPIC -o stubs/fontfix.so stubs/fontfix.c -ldl -l:libfontconfig.so.1 -l:libpangoft2-1.0.so.0
+dotnet build tests
+cd tests/bin/Debug/net48
+MONO_IOMAP=all LD_PRELOAD="$root/stubs/fontfix.so" mono xunit.console.exe GTADWModCustomSettingsEditor.Tests.dll -parallel none
