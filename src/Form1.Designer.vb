@@ -240,7 +240,6 @@ Partial Class Form1
         Me.Panel_Name.Size = New System.Drawing.Size(77, 24)
         Me.Panel_Name.TabIndex = 47
         Me.ToolTip_Name.SetToolTip(Me.Panel_Name, "[String] - the name of the location. Maximum length - 15 characters")
-        Me.ToolTip_Angle.SetToolTip(Me.Panel_Name, "[Float] - angle of the TARDIS on Z axis")
         '
         'ToolTip_X
         '
