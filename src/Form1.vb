@@ -286,8 +286,11 @@ All data could be saved in game through Programming Teleport interface or manual
 
     Private Sub txtbox_Shake_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbox_Shake.TextChanged
         Dim tlen = txtbox_Shake.TextLength
-        FontCollection = New Drawing.Text.PrivateFontCollection
-        FontCollection.AddFontFile(Application.StartupPath & "\BREAK.TTF")
+        ' One collection serves every change; only the first change, before Load, has to make it.
+        If FontCollection Is Nothing Then
+            FontCollection = New Drawing.Text.PrivateFontCollection
+            FontCollection.AddFontFile(Application.StartupPath & "\BREAK.TTF")
+        End If
         Break = FontCollection.Families(0)
         ' Fewer than 3 characters use the large 35.25 font. Three characters use 25.25 at a
         ' slightly lower, wider spot.
