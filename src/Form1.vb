@@ -31,7 +31,7 @@ Public Class Form1
     ''' Records where the left button was pressed inside the title panel. Since the panel moves with
     ''' the form, that offset stays fixed during the drag.
     ''' </summary>
-    Private Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
+    Private Sub Panel_Top_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
         If e.Button = MouseButtons.Left Then
             IsFormBeingDragged = True
 
@@ -40,13 +40,13 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Panel1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseUp
+    Private Sub Panel_Top_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseUp
         If e.Button = MouseButtons.Left Then
             IsFormBeingDragged = False
         End If
     End Sub
 
-    Private Sub Panel1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseMove
+    Private Sub Panel_Top_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseMove
         If IsFormBeingDragged Then
             Dim p As Point
             Dim Helper As New Point()
@@ -72,7 +72,7 @@ Public Class Form1
 Email me if you want to ask something or report a bug,
                               And no spam plzz")
     End Sub
-    Private Sub Panel_Sonic_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel_Sonic_Helper.MouseClick
+    Private Sub Panel_Sonic_Helper_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel_Sonic_Helper.MouseClick
         MsgBox("The distance in Metres which the Sonic Screwdriver's longwave mode operates at.")
     End Sub
     Private Sub Panel_Hads_Helper_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel_Hads_Helper.MouseClick
@@ -81,7 +81,7 @@ Email me if you want to ask something or report a bug,
     Private Sub Panel_Camera_Helper_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel_Camera_Helper.MouseClick
         MsgBox("Controls of how intensively Camera Shakes under specific situations.")
     End Sub
-    Private Sub Panel_PT_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel_PT_Helper.MouseClick
+    Private Sub Panel_PT_Helper_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel_PT_Helper.MouseClick
         MsgBox("                                Programming Teleport settings.
 All data could be saved in game through Programming Teleport interface or manually set here.")
     End Sub

@@ -36,7 +36,7 @@ Public Class Form2
     ''' Records the cursor offset inside the title panel. MouseMove then moves the form by how far
     ''' the cursor has moved from that point.
     ''' </summary>
-    Private Sub Panel1_MouseDown(ByVal sender As Object, _
+    Private Sub Panel_Top_MouseDown(ByVal sender As Object, _
 ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             IsFormBeingDragged = True
@@ -45,14 +45,14 @@ ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
         End If
     End Sub
 
-    Private Sub Panel1_MouseUp(ByVal sender As Object, _
+    Private Sub Panel_Top_MouseUp(ByVal sender As Object, _
   ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Left Then
             IsFormBeingDragged = False
         End If
     End Sub
 
-    Private Sub Panel1_MouseMove(ByVal sender As Object, _
+    Private Sub Panel_Top_MouseMove(ByVal sender As Object, _
    ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseMove
         If IsFormBeingDragged Then
             Dim temp As Point = New Point()
@@ -84,7 +84,7 @@ ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
         Form1.Show()
     End Sub
 
-    Private Sub Panel1_MouseClick(sender As Object, e As MouseEventArgs) Handles Panel_Shut.MouseClick
+    Private Sub Panel_Shut_MouseClick(sender As Object, e As MouseEventArgs) Handles Panel_Shut.MouseClick
         Form1.Location = Location
         Me.Hide()
         Form1.Show()
