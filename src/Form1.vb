@@ -49,14 +49,12 @@ Public Class Form1
     Private Sub Panel_Top_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseMove
         If IsFormBeingDragged Then
             Dim p As Point
-            Dim Helper As New Point()
             ' New location = old location + pointer movement since the press. Example: form at
             ' (100, 100), pressed at (10, 5), pointer now at (30, 5) gives (120, 100). After the
             ' move the pointer is back at (10, 5) within the panel.
             p.X = Me.Location.X + (e.X - MouseDownX)
             p.Y = Me.Location.Y + (e.Y - MouseDownY)
             Me.Location = p
-            Helper = Nothing
         End If
     End Sub
 
@@ -958,7 +956,6 @@ skip:
         Dim lngI As Long
         Dim lngJ As Long
         Dim strTemp As String
-        Dim strTempp As String
         For lngI = LBound(mbname) To UBound(mbname)
             ' The inner loop starts at lngI, so the first comparison is a slot against itself,
             ' which never swaps.
@@ -966,32 +963,26 @@ skip:
 
                 If UCase(mbname(lngJ)) < UCase(mbname(lngI)) Then
                     strTemp = mbname(lngI)
-                    strTempp = mbname(lngJ)
-                    mbname(lngI) = strTempp
+                    mbname(lngI) = mbname(lngJ)
                     mbname(lngJ) = strTemp
 
                     'INt An
                     strTemp = BankInteriors(lngI)
-                    strTempp = BankInteriors(lngJ)
-                    BankInteriors(lngI) = strTempp
+                    BankInteriors(lngI) = BankInteriors(lngJ)
                     BankInteriors(lngJ) = strTemp
                     strTemp = angle(lngI)
-                    strTempp = angle(lngJ)
-                    angle(lngI) = strTempp
+                    angle(lngI) = angle(lngJ)
                     angle(lngJ) = strTemp
 
                     'X Y Z 
                     strTemp = x(lngI)
-                    strTempp = x(lngJ)
-                    x(lngI) = strTempp
+                    x(lngI) = x(lngJ)
                     x(lngJ) = strTemp
                     strTemp = y(lngI)
-                    strTempp = y(lngJ)
-                    y(lngI) = strTempp
+                    y(lngI) = y(lngJ)
                     y(lngJ) = strTemp
                     strTemp = z(lngI)
-                    strTempp = z(lngJ)
-                    z(lngI) = strTempp
+                    z(lngI) = z(lngJ)
                     z(lngJ) = strTemp
                 End If
 

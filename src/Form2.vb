@@ -59,7 +59,6 @@ ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
             temp.X = Me.Location.X + (e.X - MouseDownX)
             temp.Y = Me.Location.Y + (e.Y - MouseDownY)
             Me.Location = temp
-            temp = Nothing
         End If
     End Sub
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
