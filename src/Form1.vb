@@ -89,16 +89,16 @@ All data could be saved in game through Programming Teleport interface or manual
         FontCollection.AddFontFile(Application.StartupPath & "\BREAK.TTF")
         ' The first family added from BREAK.TTF. All custom fonts in this form are built from it.
         Break = FontCollection.Families(0)
-        txtbox_Sonic.Font = New Drawing.Font(Break, 35.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        txtbox_Min.Font = New Drawing.Font(Break, 27.75, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+        txtbox_Sonic.Font = New Drawing.Font(Break, 35.25, FontStyle.Bold, GraphicsUnit.Point, 0)
+        txtbox_Min.Font = New Drawing.Font(Break, 27.75, FontStyle.Bold, GraphicsUnit.Point, 0)
         txtbox_Shake.Font = New Drawing.Font(Break, 25.25, FontStyle.Bold)
         txtbox_Shake.Location = New Point(296, 372)
-        txtbox_Int.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        txtbox_Angle.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        txtbox_X.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        txtbox_Y.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        txtbox_Z.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
-        txtbox_Name.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+        txtbox_Int.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
+        txtbox_Angle.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
+        txtbox_X.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
+        txtbox_Y.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
+        txtbox_Z.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
+        txtbox_Name.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
 
         If Not My.Computer.FileSystem.FileExists(File) Then
             MsgBox("File Not Found: " + File, MsgBoxStyle.Critical)
@@ -204,15 +204,15 @@ All data could be saved in game through Programming Teleport interface or manual
         ' Font shrinks as text grows: more than 3 characters gives 23.25, exactly 3 gives 25.25,
         ' fewer gives 35.25. MaxLength is 4.
         If tlen > 3 Then
-            txtbox_Sonic.Font = New Drawing.Font(Break, 23.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Sonic.Font = New Drawing.Font(Break, 23.25, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Sonic.Location = New Point(237, 122)
             txtbox_Sonic.Size = New Size(62, 40)
         ElseIf tlen = 3 Then
-            txtbox_Sonic.Font = New Drawing.Font(Break, 25.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Sonic.Font = New Drawing.Font(Break, 25.25, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Sonic.Location = New Point(237, 122)
             txtbox_Sonic.Size = New Size(62, 40)
         Else
-            txtbox_Sonic.Font = New Drawing.Font(Break, 35.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Sonic.Font = New Drawing.Font(Break, 35.25, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Sonic.Location = New Point(240, 115)
             txtbox_Sonic.Size = New Size(55, 40)
         End If
@@ -293,11 +293,11 @@ All data could be saved in game through Programming Teleport interface or manual
         ' Fewer than 3 characters use the large 35.25 font. Three characters use 25.25 at a
         ' slightly lower, wider spot.
         If tlen < 3 Then
-            txtbox_Shake.Font = New Drawing.Font(Break, 35.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Shake.Font = New Drawing.Font(Break, 35.25, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Shake.Location = New Point(299, 366)
             txtbox_Shake.Size = New Size(55, 40)
         Else
-            txtbox_Shake.Font = New Drawing.Font(Break, 25.25, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Shake.Font = New Drawing.Font(Break, 25.25, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Shake.Location = New Point(296, 372)
             txtbox_Shake.Size = New Size(62, 40)
         End If
@@ -473,16 +473,16 @@ Clearly what u just typed is not a number")
         ' gives 20.5, shorter gives 24. The Y position moves down a little as the font shrinks.
         ' MaxLength is 7.
         If tlen = 7 Then
-            txtbox_X.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_X.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_X.Location = New Point(66, 577)
         ElseIf tlen = 6 Then
-            txtbox_X.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_X.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_X.Location = New Point(66, 575)
         ElseIf tlen = 5 Then
-            txtbox_X.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_X.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_X.Location = New Point(66, 573)
         Else
-            txtbox_X.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_X.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_X.Location = New Point(66, 570)
         End If
 
@@ -525,16 +525,16 @@ Clearly what u just typed is not a number")
         FontCollection.AddFontFile(Application.StartupPath & "\BREAK.TTF")
         Break = FontCollection.Families(0)
         If tlen = 7 Then
-            txtbox_Y.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Y.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Y.Location = New Point(178, 577)
         ElseIf tlen = 6 Then
-            txtbox_Y.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Y.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Y.Location = New Point(178, 575)
         ElseIf tlen = 5 Then
-            txtbox_Y.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Y.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Y.Location = New Point(178, 573)
         Else
-            txtbox_Y.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Y.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Y.Location = New Point(178, 570)
         End If
 
@@ -573,16 +573,16 @@ Clearly what u just typed is not a number")
         FontCollection.AddFontFile(Application.StartupPath & "\BREAK.TTF")
         Break = FontCollection.Families(0)
         If tlen = 7 Then
-            txtbox_Z.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Z.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Z.Location = New Point(289, 577)
         ElseIf tlen = 6 Then
-            txtbox_Z.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Z.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Z.Location = New Point(289, 575)
         ElseIf tlen = 5 Then
-            txtbox_Z.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Z.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Z.Location = New Point(289, 573)
         Else
-            txtbox_Z.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Z.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Z.Location = New Point(289, 570)
         End If
 
@@ -622,16 +622,16 @@ Clearly what u just typed is not a number")
         FontCollection.AddFontFile(Application.StartupPath & "\BREAK.TTF")
         Break = FontCollection.Families(0)
         If tlen = 7 Then
-            txtbox_Angle.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Angle.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Angle.Location = New Point(289, 530)
         ElseIf tlen = 6 Then
-            txtbox_Angle.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Angle.Font = New Drawing.Font(Break, 16, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Angle.Location = New Point(289, 528)
         ElseIf tlen = 5 Then
-            txtbox_Angle.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Angle.Font = New Drawing.Font(Break, 20.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Angle.Location = New Point(289, 526)
         Else
-            txtbox_Angle.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Angle.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Angle.Location = New Point(289, 523)
         End If
 
@@ -673,19 +673,19 @@ Clearly what u just typed is not a number")
         ' Name font steps: 14 or more characters gives 13.5, 13 gives 14.5, 12 gives 17, 9 to 11
         ' gives 18, shorter gives 24. MaxLength is 15.
         If tlen >= 14 Then
-            txtbox_Name.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Name.Font = New Drawing.Font(Break, 13.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Name.Location = New Point(116, 625)
         ElseIf tlen = 13 Then
-            txtbox_Name.Font = New Drawing.Font(Break, 14.5, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Name.Font = New Drawing.Font(Break, 14.5, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Name.Location = New Point(116, 623)
         ElseIf tlen = 12 Then
-            txtbox_Name.Font = New Drawing.Font(Break, 17, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Name.Font = New Drawing.Font(Break, 17, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Name.Location = New Point(116, 621)
         ElseIf tlen >= 9 Then
-            txtbox_Name.Font = New Drawing.Font(Break, 18, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Name.Font = New Drawing.Font(Break, 18, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Name.Location = New Point(116, 620)
         Else
-            txtbox_Name.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            txtbox_Name.Font = New Drawing.Font(Break, 24, FontStyle.Bold, GraphicsUnit.Point, 0)
             txtbox_Name.Location = New Point(116, 619)
         End If
         ' Runs only while a bank is selected. The designer text "Allons-y" is set while the combo
