@@ -3,7 +3,7 @@ Imports System.Drawing.Text
 
 Public Class Form2
     Public banksID As Integer
-    Public detaiLevel As Integer
+    Public detailLevel As Integer
     Public Shared PFC As PrivateFontCollection
     Public Shared Break As FontFamily
     Dim IsFormBeingDragged As Boolean = False
@@ -14,19 +14,19 @@ Public Class Form2
     ''' negated value undoes it, e.g. "A" (65) with 13 gives "N" (78), and with -13 gives "A" again.
     ''' An empty string comes back unchanged.
     ''' </summary>
-    Public Shared Function crypt(ByVal cPassword As String, ByVal value As Integer)
-        For X As Integer = 1 To Len(cPassword)
-            Mid(cPassword, X, 1) = Chr(Asc(Mid(cPassword, X, 1)) + value)
+    Public Shared Function crypt(ByVal line As String, ByVal value As Integer)
+        For X As Integer = 1 To Len(line)
+            Mid(line, X, 1) = Chr(Asc(Mid(line, X, 1)) + value)
         Next
-        Return cPassword
+        Return line
     End Function
     ''' <summary>
     ''' Runs seconds * 100 + 1 steps of 10 ms, so wait(1) is about 1.01 s. DoEvents keeps the form
     ''' painting and lets other clicks run during the pause.
     ''' </summary>
     Private Sub wait(ByVal seconds As Integer)
-        Dim path As Integer = seconds * 100
-        For i As Integer = 0 To path
+        Dim steps As Integer = seconds * 100
+        For i As Integer = 0 To steps
             System.Threading.Thread.Sleep(10)
             Application.DoEvents()
         Next
@@ -69,8 +69,8 @@ ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
         picbox_Security.Hide()
         ' Form1.detail must be 0 to 3, the trackbar's range, or setting Value throws. Setting
         ' Value also raises ValueChanged.
-        detaiLevel = Form1.detail
-        trabar_Details.Value = detaiLevel
+        detailLevel = Form1.detail
+        trabar_Details.Value = detailLevel
     End Sub
 
     ''' <summary>
@@ -210,8 +210,8 @@ ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
     End Sub
 
     Private Sub trabar_Details_ValueChanged(sender As Object, e As EventArgs) Handles trabar_Details.ValueChanged
-        detaiLevel = trabar_Details.Value
-        Form1.detail = detaiLevel
+        detailLevel = trabar_Details.Value
+        Form1.detail = detailLevel
         lbl_Prompt.Select()
     End Sub
 
@@ -226,23 +226,23 @@ ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
         Next i
         ' Starts at -1 and rises by one per correct answer, so it ends as the index of the last
         ' decrypted file. A value of 2 means all three were decrypted.
-        Dim sweet As Integer = -1
+        Dim lastDecrypted As Integer = -1
         If MsgBox("Input all the answers accurately in order to decrypt the Easter Egg#.txt from the Easter Eggs folder.", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
             Dim check As String = InputBox("Who are the Two person making this mod? (NAME, NAME)")
             ' The match ignores case and needs both words, in any order.
             If check.ToLower.Contains("rowan") And check.ToLower.Contains("quill") Then
                 Encryption(0) = crypt(Encryption(0), -13)
-                sweet += 1
+                lastDecrypted += 1
                 MsgBox("Easter Egg#1.txt Access Granted!")
                 Dim check2 As String = InputBox("Cool, so you know us, but Where are We From? (COUNTRY, COUNTRY)")
                 If check2.ToLower.Contains("russia") And check2.ToLower.Contains("australia") Then
                     Encryption(1) = crypt(Encryption(1), -13)
-                    sweet += 1
+                    lastDecrypted += 1
                     MsgBox("Easter Egg#2.txt Access Granted!")
                     ' This answer must match the text exactly.
                     If InputBox("Nice job, here comes a hard one." & vbCrLf & "When is the mod's first proper release? (DD/MM/YY)") = "09/02/14" Then
                         Encryption(2) = crypt(Encryption(2), -13)
-                        sweet += 1
+                        lastDecrypted += 1
                         MsgBox("That is Correct, Remember and Never Forget" & vbCrLf & "- Easter Egg#3.txt Access Granted!")
                     End If
                 End If
@@ -258,14 +258,14 @@ ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseDown
                 writers(i).WriteLine(Encryption(i))
                 writers(i).Close()
             Next i
-            If sweet = 2 Then
+            If lastDecrypted = 2 Then
                 MsgBox("Decryption Finalized! - All Three Decrypted Easter Egg.txt will be re-encrypted once you close this message box." & vbCrLf & "Now will be a good time to check those .txt files if i am u.")
             Else
                 MsgBox("Decryption Terminated! - Decrypted Easter Egg.txt will be re-encrypted once you close this message box." & vbCrLf & "Now will be a good time to check those .txt files if i am u.")
             End If
-            ' Re-encrypts only files 0..sweet, the ones decrypted above. The files stay decrypted
-            ' on disk until the message box before this is closed.
-            For i As Integer = 0 To sweet
+            ' Re-encrypts only files 0..lastDecrypted, the ones decrypted above. The files stay
+            ' decrypted on disk until the message box before this is closed.
+            For i As Integer = 0 To lastDecrypted
                 Encryption(i) = crypt(Encryption(i), 13)
                 writers(i) = New StreamWriter(Application.StartupPath & "\Easter Eggs\Easter Egg#" & i + 1 & ".txt")
                 writers(i).WriteLine(Encryption(i))
